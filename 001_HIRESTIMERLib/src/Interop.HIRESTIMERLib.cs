@@ -10,6 +10,44 @@ namespace HIRESTIMERLib {
 	[ClassInterface(ClassInterfaceType.None)]
 	public partial class HiResTimerClass : _DHiResTimer, HiResTimer, _DHiResTimerEvents_Event
 	{
+		[DispId(1)]
+		public virtual extern int Interval
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(-514)]
+		public virtual extern bool Enabled
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(2)]
+		public virtual extern int EventsMissed
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(3)]
+		public virtual extern string Version
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		public virtual extern event _DHiResTimerEvents_TimerEventHandler Timer;
+
 		[DispId(4)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		public virtual extern void StartTimer();
@@ -130,12 +168,64 @@ namespace HIRESTIMERLib {
 			ReleaseEventSinks();
 			GC.SuppressFinalize(this);
 		}
+
+		private void ReleaseEventSinks()
+		{
+			lock (this)
+			{
+				if (m_ConnectionPoint != null)
+				{
+					foreach (_DHiResTimerEvents_SinkHelper sinkHelper in m_aEventSinkHelpers)
+					{
+						m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+					}
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+		}
 	}
 
 	[ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("F36F6845-D389-11D1-8968-006097AA579E")]
 	[TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
 	public interface _DHiResTimer
 	{
+		[DispId(1)]
+		int Interval
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(-514)]
+		bool Enabled
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(2)]
+		int EventsMissed
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
+		[DispId(3)]
+		string Version
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			set;
+		}
+
 		[DispId(4)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		void StartTimer();
@@ -159,5 +249,17 @@ namespace HIRESTIMERLib {
 
 	[ComVisible(false)]
 	public delegate void _DHiResTimerEvents_TimerEventHandler();
+
+	[ComImport, CoClass(typeof(HiResTimerClass)), Guid("F36F6845-D389-11D1-8968-006097AA579E")]
+	public interface HiResTimer : _DHiResTimer, _DHiResTimerEvents_Event
+	{
+	}
+
+	[ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+	[ComEventInterface(typeof(_DHiResTimerEvents), typeof(_DHiResTimerEvents_EventProvider))]
+	public interface _DHiResTimerEvents_Event
+	{
+		event _DHiResTimerEvents_TimerEventHandler Timer;
+	}
 
 }

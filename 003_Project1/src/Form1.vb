@@ -116,7 +116,7 @@ Friend Class Form1
             ' The timer is stopped before the probe is removed so that no tick uses GLBhandle
             ' during or after removal.
             TimerCommandProbe.Enabled = False
-            GLBStatus = PRIVALIN_RemoveProbe(GLBhandle)
+            GLBStatus = ETS_RemoveProbe(GLBhandle)
             ProbeRun = False
             CmdCreateProbe.Text = "Start"
             flag = False
@@ -130,28 +130,28 @@ Friend Class Form1
             Name = "Probe1"
             CommType = CmbCommType.Text
             FamilyType = CmbFamily.Text
-            GLBStatus = PRIVALIN_CreateProbe(Name, GLBhandle, CommType, FamilyType)
+            GLBStatus = ETS_CreateProbe(Name, GLBhandle, CommType, FamilyType)
 
             If GLBStatus = 0 Then
                 'Get model
                 Buffer = New String(Chr(2), 1024)
-                PRIVALIN_Model(GLBhandle, Buffer, 1024)
+                ETS_Model(GLBhandle, Buffer, 1024)
                 ID.Item(0).Text = Buffer
                 'Get S/N
                 Buffer = New String(Chr(2), 1024)
-                PRIVALIN_SerialNumber(GLBhandle, Buffer, 1024)
+                ETS_SerialNumber(GLBhandle, Buffer, 1024)
                 ID.Item(1).Text = Buffer
                 'Get Calibration Date
                 Buffer = New String(Chr(2), 1024)
-                PRIVALIN_CalibrationDate(GLBhandle, Buffer, 1024)
+                ETS_CalibrationDate(GLBhandle, Buffer, 1024)
                 ID.Item(2).Text = Buffer
                 'Get firmware
                 Buffer = New String(Chr(2), 1024)
-                PRIVALIN_Firmware(GLBhandle, Buffer, 1024)
+                ETS_Firmware(GLBhandle, Buffer, 1024)
                 ID.Item(3).Text = Buffer
                 'Get Units
                 Buffer = New String(Chr(2), 1024)
-                PRIVALIN_GetUnitsString(GLBhandle, Buffer, 1024)
+                ETS_GetUnitsString(GLBhandle, Buffer, 1024)
                 LabUnits.Text = Buffer
 
 
@@ -197,7 +197,7 @@ Friend Class Form1
         Dim Temp As Short
         flag = True
         SystemBusy(flag)
-        GLBStatus = PRIVALIN_ReadTemperatureSynchronous(GLBhandle, Temp)
+        GLBStatus = ETS_ReadTemperatureSynchronous(GLBhandle, Temp)
         If GLBStatus = 0 Then
             LabTemperature.Text = CStr(Temp) & " C"
             flag = False
@@ -213,7 +213,7 @@ Friend Class Form1
         Dim Bat As Short
         flag = True
         SystemBusy(flag)
-        GLBStatus = PRIVALIN_ReadBatterySynchronous(GLBhandle, Bat)
+        GLBStatus = ETS_ReadBatterySynchronous(GLBhandle, Bat)
         If GLBStatus = 0 Then
             LabBattery.Text = CStr(Bat) & "%"
             flag = False
@@ -240,7 +240,7 @@ Friend Class Form1
         Dim errstring As String
         errstring = New String(Chr(2), 1024)
 
-        PRIVALIN_GetErrorDescription(GLBStatus, errstring, 1024)
+        ETS_GetErrorDescription(GLBStatus, errstring, 1024)
         ' Starts the timer that puts the status back to "OK". Every error restarts it.
         TimerClearMsg.Enabled = True
         LabStatus.Text = errstring
@@ -291,7 +291,7 @@ Friend Class Form1
 
         ' The DLL fills these in the order Magnitude, Y, Z, X. LabField indexes 0 to 3 below
         ' follow that same order.
-        GLBStatus = PRIVALIN_ReadFieldSynchronous(GLBhandle, Magnitude, Y, Z, X)
+        GLBStatus = ETS_ReadFieldSynchronous(GLBhandle, Magnitude, Y, Z, X)
 
 
         'test to see if there was an error
@@ -322,17 +322,17 @@ Friend Class Form1
 
     Public Sub SetUnits()
         Dim buffer As String
-        GLBStatus = PRIVALIN_SetUnits(GLBhandle, GLBUnits)
+        GLBStatus = ETS_SetUnits(GLBhandle, GLBUnits)
 
         'get new units
         buffer = New String(Chr(2), 1024)
-        PRIVALIN_GetUnitsString(GLBhandle, buffer, 1024)
+        ETS_GetUnitsString(GLBhandle, buffer, 1024)
         LabUnits.Text = buffer
         LabUnits.Refresh()
     End Sub
 
     Public Sub SetRange()
-        GLBStatus = PRIVALIN_SetRange(GLBhandle, GLBRange)
+        GLBStatus = ETS_SetRange(GLBhandle, GLBRange)
 
         '!This just tells the Dll to change ranges doesn't need anything returned
     End Sub
@@ -365,10 +365,10 @@ Friend Class Form1
                 ReadBatterySync()
                 Operation = 0
             Case 3 'Zero
-                GLBStatus = PRIVALIN_ZeroProbe(GLBhandle)
+                GLBStatus = ETS_ZeroProbe(GLBhandle)
                 Operation = 0
             Case 4 'Set Range
-                GLBStatus = PRIVALIN_SetRange(GLBhandle, GLBRange)
+                GLBStatus = ETS_SetRange(GLBhandle, GLBRange)
                 Operation = 0
             Case 5 'Set Units
                 SetUnits()
