@@ -1,5 +1,3 @@
-Imports System.Diagnostics
-
 ''' <summary>Runs the window's message loop, as a person waiting would, so that its timers tick.</summary>
 Module WindowPump
     Public Sub Pump(ByVal milliseconds As Integer)
