@@ -135,8 +135,9 @@ namespace HIRESTIMERLib {
 				lock (this)
 				{
 					// The count is read once, before the loop; the loop breaks right after
-					// RemoveAt, so the shifted list is never read with a stale count.
-					int count = m_aEventSinkHelpers.Count;
+					// RemoveAt, so the shifted list is never read with a stale count. With no list
+					// (nothing added yet, or the last sink gone) there is nothing to remove.
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int index = 0; index < count; index++)
 					{
 						_DHiResTimerEvents_SinkHelper sinkHelper = (_DHiResTimerEvents_SinkHelper)m_aEventSinkHelpers[index];

@@ -80,6 +80,11 @@ Public Class TimerTests
             Pump(100)
             Assert.True(timer.EventsMissed >= 4, "missed " & timer.EventsMissed)
             Assert.Equal("1.0.0.0", timer.Version)
+
+            ' Removing a handler that the event provider never had leaves it as it was.
+            Dim providerType = GetType(HIRESTIMERLib.HiResTimer).Assembly.GetType("HIRESTIMERLib._DHiResTimerEvents_EventProvider")
+            Dim provider = CType(Activator.CreateInstance(providerType, New Object() {Nothing}), HIRESTIMERLib._DHiResTimerEvents_Event)
+            RemoveHandler provider.Timer, Sub() ticks += 1
         End Using
     End Sub
 End Class
