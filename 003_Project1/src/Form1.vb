@@ -361,9 +361,11 @@ Friend Class Form1
             Case 1 'Read Temperature
                 ReadTemperatureSync()
                 Operation = 0
+                Exit Sub 'ReadTemperatureSync reports its own error and status
             Case 2 'Read Batt.
                 ReadBatterySync()
                 Operation = 0
+                Exit Sub 'ReadBatterySync reports its own error and status
             Case 3 'Zero
                 GLBStatus = ETS_ZeroProbe(GLBhandle)
                 Operation = 0
@@ -377,6 +379,8 @@ Friend Class Form1
 
         If GLBStatus <> 0 Then 'If an error occurred report it
             DisplayError()
+        Else
+            SystemBusy(False)
         End If
     End Sub
     Private Sub TimerSampleRate_Timer(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TimerSampleRate.Timer
