@@ -283,15 +283,15 @@ Friend Class Form1
         '!                      Average Frequency (if available)
         '!
         '!*********************************************************************
-        Dim Magnitude As Single
-        Dim Y As Single
         Dim X As Single
+        Dim Y As Single
+        Dim Magnitude As Single
         Dim Z As Single
 
 
-        ' The DLL fills these in the order Magnitude, Y, Z, X. LabField indexes 0 to 3 below
+        ' The DLL fills these in the order X, Y, Z, Magnitude. LabField indexes 0 to 3 below
         ' follow that same order.
-        GLBStatus = ETS_ReadFieldSynchronous(GLBhandle, Magnitude, Y, Z, X)
+        GLBStatus = ETS_ReadFieldSynchronous(GLBhandle, X, Y, Z, Magnitude)
 
 
         'test to see if there was an error
@@ -300,10 +300,10 @@ Friend Class Form1
             ' polls.
             SampleCnt = SampleCnt + 1
 
-            LabField(0).Text = VB6.Format(Magnitude, "0.000") 'Mag
+            LabField(0).Text = VB6.Format(X, "0.000") 'X
             LabField(1).Text = VB6.Format(Y, "0.000") 'Y
             LabField(2).Text = VB6.Format(Z, "0.000")   'Z
-            LabField(3).Text = VB6.Format(X, "0.000") 'X
+            LabField(3).Text = VB6.Format(Magnitude, "0.000") 'Mag
 
         Else
             LabField(0).Text = ""
