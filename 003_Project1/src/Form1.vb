@@ -55,8 +55,9 @@ Friend Class Form1
 
     Dim SampleCnt As Short
     ''' <summary>
-    ''' Pending command for the next TimerCommandProbe tick. 0 means continuous field reading; 1 to
-    ''' 5 run once and then fall back to 0. A second click before the tick replaces the first.
+    ''' Pending command for the next TimerCommandProbe tick. READ_FIELD means continuous field
+    ''' reading; the others run once and then fall back to READ_FIELD. A second click before the
+    ''' tick replaces the first.
     ''' </summary>
     Dim Operation As Short 'What probe should be doing in next loop
     Dim GLBRange As Integer
@@ -69,7 +70,7 @@ Friend Class Form1
         ' Index 0 is "Auto" and indexes 1 to 5 are Range 1 to Range 5, passed to the DLL
         ' unchanged.
         GLBRange = cmbRange.SelectedIndex
-        Operation = 4 'Set Range
+        Operation = SET_RANGE 'Set Range
 
 
     End Sub
@@ -78,25 +79,25 @@ Friend Class Form1
 
         ' Unit 1 therefore sends 1 and Unit 3 sends 3.
         GLBUnits = cmbUnits.SelectedIndex + 1 'Units in Dll are 1,2,and 3 not 0,1,2
-        Operation = 5 'Set Units
+        Operation = SET_UNITS 'Set Units
 
 
     End Sub
 
     Private Sub CmdReadBattery_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdReadBattery.Click
 
-        Operation = 2 'Read Battery
+        Operation = READ_BATTERY 'Read Battery
     End Sub
 
     Private Sub CmdReadTemp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdReadTemp.Click
 
-        Operation = 1 'ReadTemp
+        Operation = READ_TEMPERATURE 'ReadTemp
 
     End Sub
 
     Private Sub CmdZero_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdZero.Click
 
-        Operation = 3 'Zero Probe
+        Operation = ZERO_PROBE 'Zero Probe
     End Sub
 
 
@@ -132,26 +133,26 @@ Friend Class Form1
             FamilyType = CmbFamily.Text
             GLBStatus = ETS_CreateProbe(Name, GLBhandle, CommType, FamilyType)
 
-            If GLBStatus = 0 Then
+            If GLBStatus = PSF_OK Then
                 'Get model
-                Buffer = New String(Chr(2), 1024)
-                ETS_Model(GLBhandle, Buffer, 1024)
+                Buffer = New String(Chr(PLACEHOLDER), BufSize)
+                ETS_Model(GLBhandle, Buffer, BufSize)
                 ID.Item(0).Text = Buffer
                 'Get S/N
-                Buffer = New String(Chr(2), 1024)
-                ETS_SerialNumber(GLBhandle, Buffer, 1024)
+                Buffer = New String(Chr(PLACEHOLDER), BufSize)
+                ETS_SerialNumber(GLBhandle, Buffer, BufSize)
                 ID.Item(1).Text = Buffer
                 'Get Calibration Date
-                Buffer = New String(Chr(2), 1024)
-                ETS_CalibrationDate(GLBhandle, Buffer, 1024)
+                Buffer = New String(Chr(PLACEHOLDER), BufSize)
+                ETS_CalibrationDate(GLBhandle, Buffer, BufSize)
                 ID.Item(2).Text = Buffer
                 'Get firmware
-                Buffer = New String(Chr(2), 1024)
-                ETS_Firmware(GLBhandle, Buffer, 1024)
+                Buffer = New String(Chr(PLACEHOLDER), BufSize)
+                ETS_Firmware(GLBhandle, Buffer, BufSize)
                 ID.Item(3).Text = Buffer
                 'Get Units
-                Buffer = New String(Chr(2), 1024)
-                ETS_GetUnitsString(GLBhandle, Buffer, 1024)
+                Buffer = New String(Chr(PLACEHOLDER), BufSize)
+                ETS_GetUnitsString(GLBhandle, Buffer, BufSize)
                 LabUnits.Text = Buffer
 
 
@@ -183,7 +184,7 @@ Friend Class Form1
     Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' For the two DropDownList combos, setting Text selects the matching item and raises their
-        ' SelectedIndexChanged handlers. This leaves Operation at 5, so the first tick after Start
+        ' SelectedIndexChanged handlers. This leaves Operation at SET_UNITS, so the first tick after Start
         ' sets the units before field reading begins.
         CmbCommType.Text = "Com1"
         CmbFamily.Text = "HI-Any"
@@ -198,7 +199,7 @@ Friend Class Form1
         flag = True
         SystemBusy(flag)
         GLBStatus = ETS_ReadTemperatureSynchronous(GLBhandle, Temp)
-        If GLBStatus = 0 Then
+        If GLBStatus = PSF_OK Then
             LabTemperature.Text = CStr(Temp) & " C"
             flag = False
             SystemBusy(flag)
@@ -214,7 +215,7 @@ Friend Class Form1
         flag = True
         SystemBusy(flag)
         GLBStatus = ETS_ReadBatterySynchronous(GLBhandle, Bat)
-        If GLBStatus = 0 Then
+        If GLBStatus = PSF_OK Then
             LabBattery.Text = CStr(Bat) & "%"
             flag = False
             SystemBusy(flag)
@@ -238,9 +239,9 @@ Friend Class Form1
         '!
         '!*******************************************************************************
         Dim errstring As String
-        errstring = New String(Chr(2), 1024)
+        errstring = New String(Chr(PLACEHOLDER), BufSize)
 
-        ETS_GetErrorDescription(GLBStatus, errstring, 1024)
+        ETS_GetErrorDescription(GLBStatus, errstring, BufSize)
         ' Starts the timer that puts the status back to "OK". Every error restarts it.
         TimerClearMsg.Enabled = True
         LabStatus.Text = errstring
@@ -295,7 +296,7 @@ Friend Class Form1
 
 
         'test to see if there was an error
-        If GLBStatus = 0 Then
+        If GLBStatus = PSF_OK Then
             ' Counts only successful reads, so the rate shown by TimerSampleRate excludes failed
             ' polls.
             SampleCnt = SampleCnt + 1
@@ -325,8 +326,8 @@ Friend Class Form1
         GLBStatus = ETS_SetUnits(GLBhandle, GLBUnits)
 
         'get new units
-        buffer = New String(Chr(2), 1024)
-        ETS_GetUnitsString(GLBhandle, buffer, 1024)
+        buffer = New String(Chr(PLACEHOLDER), BufSize)
+        ETS_GetUnitsString(GLBhandle, buffer, BufSize)
         LabUnits.Text = buffer
         LabUnits.Refresh()
     End Sub
@@ -352,32 +353,32 @@ Friend Class Form1
         BOOL_TRUE = True
 
         ' Cleared first so that only a status set during this tick gets reported below.
-        GLBStatus = 0
+        GLBStatus = PSF_OK
         SystemBusy(BOOL_TRUE)
 
         Select Case Operation
-            Case 0 'Read Gauss Probe
+            Case READ_FIELD 'Read Gauss Probe
                 ReadFieldSync()
-            Case 1 'Read Temperature
+            Case READ_TEMPERATURE 'Read Temperature
                 ReadTemperatureSync()
-                Operation = 0
+                Operation = READ_FIELD
                 Exit Sub 'ReadTemperatureSync reports its own error and status
-            Case 2 'Read Batt.
+            Case READ_BATTERY 'Read Batt.
                 ReadBatterySync()
-                Operation = 0
+                Operation = READ_FIELD
                 Exit Sub 'ReadBatterySync reports its own error and status
-            Case 3 'Zero
+            Case ZERO_PROBE 'Zero
                 GLBStatus = ETS_ZeroProbe(GLBhandle)
-                Operation = 0
-            Case 4 'Set Range
+                Operation = READ_FIELD
+            Case SET_RANGE 'Set Range
                 GLBStatus = ETS_SetRange(GLBhandle, GLBRange)
-                Operation = 0
-            Case 5 'Set Units
+                Operation = READ_FIELD
+            Case SET_UNITS 'Set Units
                 SetUnits()
-                Operation = 0
+                Operation = READ_FIELD
         End Select
 
-        If GLBStatus <> 0 Then 'If an error occurred report it
+        If GLBStatus <> PSF_OK Then 'If an error occurred report it
             DisplayError()
         Else
             SystemBusy(False)
