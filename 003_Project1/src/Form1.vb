@@ -107,26 +107,20 @@ Friend Class Form1
         Dim CommType As String
         Dim FamilyType As String
         Dim Buffer As String
-        Dim flag As Boolean
-
-        Dim BOOL_TRUE As Boolean
-        BOOL_TRUE = True
 
         'Initialization Probe
-        If ProbeRun = BOOL_TRUE Then
+        If ProbeRun Then
             ' The timer is stopped before the probe is removed so that no tick uses GLBhandle
             ' during or after removal.
             TimerCommandProbe.Enabled = False
             GLBStatus = ETS_RemoveProbe(GLBhandle)
             ProbeRun = False
             CmdCreateProbe.Text = "Start"
-            flag = False
-            SystemBusy(flag)
+            SystemBusy(False)
         Else
             ' The identity fields and the battery and temperature readings are fetched before the
             ' timer is enabled, so these calls never share the handle with a tick.
-            flag = True
-            SystemBusy(flag)
+            SystemBusy(True)
             DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor
             Name = "Probe1"
             CommType = CmbCommType.Text
@@ -170,8 +164,7 @@ Friend Class Form1
                 TimerCommandProbe.Enabled = True
                 CmdCreateProbe.Text = "STOP"
                 ProbeRun = True
-                flag = False
-                SystemBusy(flag)
+                SystemBusy(False)
             Else
                 DisplayError()
             End If
@@ -194,15 +187,12 @@ Friend Class Form1
     End Sub
 
     Public Sub ReadTemperatureSync()
-        Dim flag As Boolean
         Dim Temp As Short
-        flag = True
-        SystemBusy(flag)
+        SystemBusy(True)
         GLBStatus = ETS_ReadTemperatureSynchronous(GLBhandle, Temp)
         If GLBStatus = PSF_OK Then
             LabTemperature.Text = CStr(Temp) & " C"
-            flag = False
-            SystemBusy(flag)
+            SystemBusy(False)
 
         Else
             DisplayError()
@@ -210,15 +200,12 @@ Friend Class Form1
     End Sub
 
     Public Sub ReadBatterySync()
-        Dim flag As Boolean
         Dim Bat As Short
-        flag = True
-        SystemBusy(flag)
+        SystemBusy(True)
         GLBStatus = ETS_ReadBatterySynchronous(GLBhandle, Bat)
         If GLBStatus = PSF_OK Then
             LabBattery.Text = CStr(Bat) & "%"
-            flag = False
-            SystemBusy(flag)
+            SystemBusy(False)
 
         Else
             DisplayError()
@@ -349,12 +336,10 @@ Friend Class Form1
     Private Sub TimerCommandProbe_Timer(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TimerCommandProbe.Timer
 
         'Does different commands from the probe.
-        Dim BOOL_TRUE As Boolean
-        BOOL_TRUE = True
 
         ' Cleared first so that only a status set during this tick gets reported below.
         GLBStatus = PSF_OK
-        SystemBusy(BOOL_TRUE)
+        SystemBusy(True)
 
         Select Case Operation
             Case READ_FIELD 'Read Gauss Probe
