@@ -129,7 +129,7 @@ namespace AxHIRESTIMERLib
 				eventMulticaster = new AxHiResTimerEventMulticaster(this);
 				// Any failure here is discarded, which leaves cookie null and the Timer event
 				// never raised.
-				cookie = new AxHost.ConnectionPointCookie((object)ocx, (object)eventMulticaster, typeof(HIRESTIMERLib._DHiResTimerEvents));
+				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(HIRESTIMERLib._DHiResTimerEvents));
 			}
 			catch (Exception )
 			{
