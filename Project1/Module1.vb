@@ -57,23 +57,23 @@ Module Module1
 	Public Declare Function ETS_CombinedField Lib "ETSProbe.dll" Alias "CombinedField" (ByVal handle As Integer, ByRef volts As Single) As Short
 
 	''' <summary>
-	''' The native code writes into str_Renamed, so pass a string already at least cnt characters
+	''' The native code writes into str, so pass a string already at least cnt characters
 	''' long, e.g. Space(BufSize) with cnt = BufSize. Declare passes strings as ANSI. The same
-	''' applies to every str_Renamed/cnt pair.
+	''' applies to every str/cnt pair.
 	''' </summary>
-	Public Declare Sub ETS_Model Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short)
+	Public Declare Sub ETS_Model Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short)
 
-	Public Declare Sub ETS_SerialNumber Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short)
-	Public Declare Sub ETS_CalibrationDate Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short)
-	Public Declare Sub ETS_Firmware Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short)
+	Public Declare Sub ETS_SerialNumber Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short)
+	Public Declare Sub ETS_CalibrationDate Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short)
+	Public Declare Sub ETS_Firmware Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short)
 
-	Public Declare Function ETS_ProbeName Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short) As Short 'gets the type of probe-it's not stored in the probe
+	Public Declare Function ETS_ProbeName Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short) As Short 'gets the type of probe-it's not stored in the probe
 
 	Public Declare Function ETS_SetRange Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal range As Integer) As Short 'only for dual-range probes
 	Public Declare Function ETS_SetUnits Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal unit As Integer) As Short
-	Public Declare Function ETS_GetUnitsString Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short) As Short
+	Public Declare Function ETS_GetUnitsString Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short) As Short
 
-	Public Declare Sub ETS_GetErrorDescription Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str_Renamed As String, ByVal cnt As Short)
+	Public Declare Sub ETS_GetErrorDescription Lib "ETSProbe.dll" (ByVal handle As Integer, ByVal str As String, ByVal cnt As Short)
 
 	Public Declare Function ETS_ZeroProbe Lib "ETSProbe.dll" (ByVal handle As Integer) As Short 'zero's any set offsets
 
@@ -84,5 +84,5 @@ Module Module1
 	''' <summary>
 	''' Takes no handle, so it can be called before any probe is created.
 	''' </summary>
-	Public Declare Function ETS_Version Lib "ETSProbe.dll" (ByVal str_Renamed As String, ByVal cnt As Short) As Short
+	Public Declare Function ETS_Version Lib "ETSProbe.dll" (ByVal str As String, ByVal cnt As Short) As Short
 End Module
